@@ -179,7 +179,7 @@ Public Class Form1
     End Sub
 
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
             If TextBox1.Text.ToLower.StartsWith("http://") = False Then
                 TextBox1.Text = "http://" & TextBox1.Text
             End If
@@ -211,7 +211,7 @@ Public Class Form1
 
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
 
-        If e.KeyChar = (ChrW(Keys.Enter)) Then
+        If e.KeyChar = (ChrW(Windows.Forms.Keys.Enter)) Then
             userisclickinglink = True
             ' The query is inserted exactly as typed, between the SearchProvider and
             ' SearchProviderEndURL settings.

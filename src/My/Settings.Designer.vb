@@ -249,6 +249,18 @@ Namespace My
                 Me("NeedsToClose") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/MSNToolbarSetup.exe")>  _
+        Public Property ToolbarDownloadURL() As String
+            Get
+                Return CType(Me("ToolbarDownloadURL"),String)
+            End Get
+            Set
+                Me("ToolbarDownloadURL") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
