@@ -86,7 +86,7 @@ Public Class Form1
 
                 Form2.WebBrowser1.Navigate(My.Settings.HomePage, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
                 Form2.Show()
-                Me.Close()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
 
             End If
             AlreadyOpen = -1
@@ -180,7 +180,7 @@ Public Class Form1
 
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         If e.KeyCode = Windows.Forms.Keys.Enter Then
-            If TextBox1.Text.ToLower.StartsWith("http://") = False Then
+            If TextBox1.Text.ToLower.StartsWith("http://") = False AndAlso TextBox1.Text.ToLower.StartsWith("https://") = False Then
                 TextBox1.Text = "http://" & TextBox1.Text
             End If
             userisclickinglink = False
@@ -630,8 +630,6 @@ Public Class Form1
         End If
         My.Settings.CurrentURL = WebBrowser1.Url.ToString
         Form2.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
-        Form2.BackgroundImage = My.Resources.BackImageLandscapeRight
-
         Form2.StartPosition = FormStartPosition.Manual
         Form2.Location = New Point(Me.Location.X - 145.5, Me.Location.Y + 145.5)
         Form2.Show()

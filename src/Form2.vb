@@ -9,7 +9,7 @@ Public Class Form2
     ''' <summary>
     ''' Win32 calls that Timer1 uses to find the page alert dialog and bring it to the front.
     ''' </summary>
-    Public Declare Function FindWindow Lib "User32.dll" Alias "FindWindow" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "User32.dll" Alias "FindWindow" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpClassName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
     Public Declare Function SetForegroundWindow Lib "User32.dll" Alias "SetForegroundWindow" (ByVal Hwnd As IntPtr) As Boolean
 
     Dim m_Location As Point

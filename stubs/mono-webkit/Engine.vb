@@ -32,7 +32,12 @@ Namespace Mono.WebKit
         End Function
 
         Private Sub Host_MouseClick(ByVal sender As Object, ByVal e As Windows.Forms.MouseEventArgs)
-            If page IsNot Nothing Then page.RaiseClick(e.Location)
+            If page Is Nothing Then Return
+            Dim clicked As Node = page.RaiseClick(e.Location)
+            ' A click on a link follows it: the page starts that navigation.
+            If clicked.TagName = "A" AndAlso clicked.HasAttribute("href") Then
+                Go(New Uri(New Uri(page.Url), clicked.GetAttribute("href")).AbsoluteUri)
+            End If
         End Sub
 
         Public ReadOnly Property Document As IDocument

@@ -42,21 +42,29 @@ Namespace Mono.WebKit
             Next
         End Sub
 
-        ''' <summary>A click on the page: the document's Click names the element clicked.</summary>
-        Friend Sub RaiseClick(ByVal point As Drawing.Point)
+        ''' <summary>
+        ''' A click on the page: the document's Click names the element clicked, which is given back.
+        ''' </summary>
+        Friend Function RaiseClick(ByVal point As Drawing.Point) As Node
             clickPoint = point
-            RaiseEvent Click(Me, New NodeEventArgs(CType(GetElement(point.X, point.Y), INode)))
-        End Sub
+            Dim clicked As Node = ElementAt(point.Y)
+            RaiseEvent Click(Me, New NodeEventArgs(CType(clicked.Proxy, INode)))
+            Return clicked
+        End Function
+
+        ''' <summary>The element in the row at y, or the document itself below the last row.</summary>
+        Private Function ElementAt(ByVal y As Integer) As Node
+            Dim row As Integer = y \ RowHeight
+            If row >= 0 AndAlso row < elements.Count Then Return elements(row)
+            Return Me
+        End Function
 
         ''' <summary>
-        ''' The element in the row at y, or the document itself below the last row. Mono's control
-        ''' asks for (0, 0) after every click, so that point stands for the last click.
+        ''' Mono's control asks for (0, 0) after every click, so that point stands for the last click.
         ''' </summary>
         Public Function GetElement(ByVal x As Integer, ByVal y As Integer) As IElement
             If x = 0 AndAlso y = 0 Then y = clickPoint.Y
-            Dim row As Integer = y \ RowHeight
-            If row >= 0 AndAlso row < elements.Count Then Return CType(elements(row).Proxy, IElement)
-            Return CType(Proxy, IElement)
+            Return CType(ElementAt(y).Proxy, IElement)
         End Function
 
         Public Function GetAttribute(ByVal name As String) As String
