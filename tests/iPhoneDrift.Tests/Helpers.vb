@@ -147,3 +147,28 @@ Module Helpers
         Return CType(image, Bitmap).GetPixel(0, 0)
     End Function
 End Module
+
+''' <summary>Answers the program's modal windows from a timer, as a user would, and tells what they were.</summary>
+Public Class DialogCloser
+    Private ReadOnly ticker As New Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly answer As Action(Of Form)
+    Public ReadOnly Seen As New List(Of Form)
+    Public ReadOnly Texts As New List(Of String)
+
+    Public Sub New(ByVal answer As Action(Of Form))
+        Me.answer = answer
+        AddHandler ticker.Tick, AddressOf Look
+        ticker.Start()
+    End Sub
+
+    Private Sub Look(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If open.Modal AndAlso Not Seen.Contains(open) Then
+                Seen.Add(open)
+                Dim field = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Texts.Add(If(field Is Nothing, open.Text, CStr(field.GetValue(open))))
+                answer(open)
+            End If
+        Next
+    End Sub
+End Class
