@@ -108,7 +108,15 @@ Namespace Mono.WebKit
                 Return Engine.Cookies.GetCookieHeader(New Uri(address))
             End Get
             Set(ByVal value As String)
-                Engine.Cookies.SetCookies(New Uri(address), value)
+                Dim page As New Uri(address)
+                Engine.Cookies.SetCookies(page, value)
+                ' Mono's container keeps a cookie that is set again as expired: it is expired here.
+                Dim expires = Regex.Match(value, "expires=([^;]+)", RegexOptions.IgnoreCase)
+                If expires.Success AndAlso DateTime.Parse(expires.Groups(1).Value) < DateTime.Now Then
+                    For Each kept As Cookie In Engine.Cookies.GetCookies(page)
+                        If kept.Name = value.Split("="c)(0).Trim() Then kept.Expired = True
+                    Next
+                End If
             End Set
         End Property
     End Class

@@ -17,6 +17,8 @@ Module Helpers
     ''' </summary>
     Private Function StartSite() As String
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
+        ' A settings store of the run's own.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName)
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port
