@@ -83,6 +83,7 @@ Module Helpers
             .Form1 = Nothing : .Form2 = Nothing : .Settings = Nothing : .BingWindow = Nothing
         End With
         SetupGate.Set()
+        DialogCloser.StopAll()
     End Sub
 
     ''' <summary>The program's own instances of its windows (its My.Forms).</summary>
@@ -156,11 +157,21 @@ Public Class DialogCloser
     Private ReadOnly answer As Action(Of Form)
     Public ReadOnly Seen As New List(Of Form)
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>The closers of the running test: Reset stops them.</summary>
+    Public Shared ReadOnly Running As New List(Of DialogCloser)
 
     Public Sub New(ByVal answer As Action(Of Form))
         Me.answer = answer
         AddHandler ticker.Tick, AddressOf Look
         ticker.Start()
+        Running.Add(Me)
+    End Sub
+
+    Public Shared Sub StopAll()
+        For Each closer In Running
+            closer.ticker.Stop()
+        Next
+        Running.Clear()
     End Sub
 
     Private Sub Look(ByVal sender As Object, ByVal e As EventArgs)
