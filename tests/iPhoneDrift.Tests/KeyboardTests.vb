@@ -1,13 +1,25 @@
 Public Class KeyboardTests
     <Fact>
-    Public Sub Keyboard_OpensOnAddressBox_AndGoClosesIt()
+    Public Sub Keyboard_TypesIntoAddressBox_AndGoLoads()
         Dim form = Start()
+        form.Activate()
+        Fire(form.Panel1, "MouseEnter")
         Fire(form.TextBox1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
         Assert.True(form.KeyboardURLPanel.Visible AndAlso form.KeysPanel.Visible)
-        Assert.Equal(-1, KeyboardOpen)
+        form.TextBox1.Focus()
+        form.TextBox1.Text = ""
+        For Each key As PictureBox In New PictureBox() {form.KeyW, form.KeyDot, form.KeyA, form.KeyCom, form.KeySlash}
+            Fire(key, "Click")
+        Next
+        Assert.True(Pump(Function() form.TextBox1.Text = "w.a.com/", 2), "typed: " & form.TextBox1.Text)
+        Fire(form.KeyDelete, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+        Assert.True(Pump(Function() form.TextBox1.Text = "w.a.com", 2), "typed: " & form.TextBox1.Text)
+
+        form.TextBox1.Text = Site.Substring("http://".Length) & "/b"
         Fire(form.KeyGo, "Click")
         Assert.False(form.KeyboardURLPanel.Visible OrElse form.KeysPanel.Visible)
-        Assert.Equal(0, KeyboardOpen)
+        Assert.True(Pump(Function() form.Label1.Text = "Page B"))
+        Assert.Equal(Site & "/b", form.TextBox1.Text)
     End Sub
 
     <Fact>

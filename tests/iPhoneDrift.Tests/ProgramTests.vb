@@ -22,8 +22,8 @@ Public Class ProgramTests
     End Function
 
     ''' <summary>Clicks a point of the window given in the designer's pixels (the form is scaled to its font).</summary>
-    Private Shared Sub ClickWindow(ByVal program As Process, ByVal title As String, ByVal designWidth As Integer, ByVal x As Integer, ByVal y As Integer)
-        Dim window = Xdo("search --sync --onlyvisible --pid " & program.Id & " --name """ & title & """").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
+    Private Shared Sub ClickWindow(ByVal title As String, ByVal designWidth As Integer, ByVal x As Integer, ByVal y As Integer)
+        Dim window = Xdo("search --sync --onlyvisible --name """ & title & """").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
         Dim shape = Xdo("getwindowgeometry --shell " & window)
         Dim value = Function(name As String) CInt(Text.RegularExpressions.Regex.Match(shape, name & "=(\d+)").Groups(1).Value)
         Dim scale = value("WIDTH") / designWidth
@@ -32,7 +32,9 @@ Public Class ProgramTests
     End Sub
 
     ''' <summary>The first start writes the store; its values are edited as a test's own.</summary>
-    Private Function PreparedStore() As String
+    Private Function PreparedStore(Optional ByVal firstRun As Boolean = False) As String
+        ' The test run's own windows are closed first, so that only the program's are searched.
+        Reset()
         Dim first = Launch(engine:=False)
         Dim config As String = Nothing
         Pump(Function()
@@ -42,7 +44,8 @@ Public Class ProgramTests
         first.Kill()
         first.WaitForExit()
         Dim text = IO.File.ReadAllText(config)
-        IO.File.WriteAllText(config, text.Replace("http://www.cnn.com", Site & "/a"))
+        text = text.Replace("http://www.cnn.com", Site & "/a").Replace("http://127.0.0.1/MSNToolbarSetup.exe", Site & "/setup.exe")
+        IO.File.WriteAllText(config, If(firstRun, text.Replace("<value>True</value>", "<value>False</value>"), text))
         Return text
     End Function
 
@@ -58,7 +61,23 @@ Public Class ProgramTests
     Public Sub CloseButton_EndsTheProgram()
         PreparedStore()
         Using program = Launch()
-            ClickWindow(program, "iPhone Drift", 427, 395 + 3 + 11, 16 + 1 + 11)
+            ClickWindow("iPhone Drift", 427, 395 + 3 + 11, 16 + 1 + 11)
+            Assert.True(program.WaitForExit(10000))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloseDuringDownload_EndsWhenDownloadFinishes()
+        PreparedStore(firstRun:=True)
+        SetupGate.Reset()
+        Using program = Launch()
+            ClickWindow("MSN Toolbar", 280, 12 + 60, 84 + 20)
+            ' The window manager asks Form1 to close, as its close button in a task bar does.
+            Dim window = Xdo("search --sync --onlyvisible --name ""iPhone Drift""").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
+            Process.Start("wmctrl", "-i -c " & window).WaitForExit()
+            Assert.False(program.WaitForExit(2000))
+            Assert.Equal("", Xdo("search --onlyvisible --name ""iPhone Drift""").Trim())
+            SetupGate.Set()
             Assert.True(program.WaitForExit(10000))
         End Using
     End Sub
