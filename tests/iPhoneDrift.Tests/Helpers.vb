@@ -13,7 +13,7 @@ Module Helpers
 
     ''' <summary>
     ''' /a has a text field in row 4 and a link to /b in row 5 (20 pixels a row), /search echoes
-    ''' its query in the title, /cookie sets a cookie, /setup.exe waits for SetupGate.
+    ''' its query in the title, /cookie sets a cookie and echoes the one sent back, /setup.exe waits for SetupGate.
     ''' </summary>
     Private Function StartSite() As String
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
@@ -48,7 +48,7 @@ Module Helpers
                 html = "<title>Results " & context.Request.Url.Query & "</title>"
             Case "/cookie"
                 context.Response.AppendHeader("Set-Cookie", "taste=oat; path=/")
-                html = "<title>Cookie</title>"
+                html = "<title>Cookie " & context.Request.Headers("Cookie") & "</title>"
             Case "/setup.exe"
                 SetupGate.WaitOne()
                 html = "setup"

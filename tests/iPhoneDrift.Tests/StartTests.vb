@@ -1,6 +1,11 @@
 Public Class StartTests
     <Fact>
     Public Sub Start_OpensHomePageWithTitleAndClock()
+        ' The application framework's main form is the program's Form1.
+        Dim application As New iPhone_Drift.My.MyApplication()
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(iPhone_Drift.My.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(application, Nothing)
+        Assert.Same(Portrait, application.GetType().GetProperty("MainForm", flags).GetValue(application))
         Dim form = Start()
         Assert.Equal("Page A", form.Label1.Text)
         Assert.Equal(Site & "/a", form.TextBox1.Text)

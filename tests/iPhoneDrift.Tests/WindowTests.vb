@@ -83,11 +83,15 @@ Public Class WindowTests
         Dim form = Start()
         Press(form.TextBox1, Site & "/cookie")
         Assert.True(Pump(Function() form.Label1.Text = "Cookie"))
+        Fire(form.RefreshButton, "Click")
+        Assert.True(Pump(Function() form.Label1.Text = "Cookie taste=oat"))
         Assert.Equal("taste=oat", form.WebBrowser1.Document.Cookie)
         Fire(form.Options, "Click")
         Fire(Options.ClearCookies, "Click")
         Assert.Equal("", form.WebBrowser1.Document.Cookie)
         Assert.True(Options.TickClearCookies.Visible)
+        Fire(form.RefreshButton, "Click")
+        Assert.True(Pump(Function() form.Label1.Text = "Cookie"))
     End Sub
 
     <Fact>
