@@ -1,4 +1,3 @@
-Imports System.Net
 ''' <summary>
 ''' First-run offer of the MSN Toolbar, shown once by Form1's Timer3. Continue downloads the setup
 ''' in the background while StillDownloading is set; a close of Form1 put off meanwhile

@@ -6,12 +6,6 @@
 ' public member of the same name on the engine, document or element. A member that they lack
 ' throws NotSupportedException; adding or removing a handler of an event they never raise does
 ' nothing.
-Imports System.Runtime.Remoting
-Imports System.Runtime.Remoting.Activation
-Imports System.Runtime.Remoting.Messaging
-Imports System.Runtime.Remoting.Proxies
-Imports System.Runtime.Remoting.Services
-
 Namespace Mono.WebKit
 
     ''' <summary>

@@ -1,7 +1,3 @@
-Imports System.Net
-Imports System.Reflection
-Imports System.Threading
-
 ''' <summary>
 ''' Pages served on 127.0.0.1 for the tests, and the steps that drive the program's own forms the
 ''' way a user does.

@@ -1,5 +1,3 @@
-Imports Resources = iPhone_Drift.My.Resources.Resources
-
 Public Class WindowTests
     <Fact>
     Public Sub Rotate_SwitchesWindowsOnSamePage()
