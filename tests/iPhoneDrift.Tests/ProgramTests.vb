@@ -21,10 +21,13 @@ Public Class ProgramTests
         End Using
     End Function
 
+    Private Shared Function FirstWindow(ByVal title As String) As String
+        Return Xdo("search --sync --onlyvisible --name """ & title & """").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
+    End Function
+
     ''' <summary>Clicks a point of the window given in the designer's pixels (the form is scaled to its font).</summary>
     Private Shared Sub ClickWindow(ByVal title As String, ByVal designWidth As Integer, ByVal x As Integer, ByVal y As Integer)
-        Dim window = Xdo("search --sync --onlyvisible --name """ & title & """").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
-        Dim shape = Xdo("getwindowgeometry --shell " & window)
+        Dim shape = Xdo("getwindowgeometry --shell " & FirstWindow(title))
         Dim value = Function(name As String) CInt(Text.RegularExpressions.Regex.Match(shape, name & "=(\d+)").Groups(1).Value)
         Dim scale = value("WIDTH") / designWidth
         Threading.Thread.Sleep(1000)
@@ -67,14 +70,22 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub WindowClose_WithNoDownload_EndsTheProgram()
+        PreparedStore()
+        Using program = Launch()
+            Process.Start("wmctrl", "-i -c " & FirstWindow("iPhone Drift")).WaitForExit()
+            Assert.True(program.WaitForExit(10000))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CloseDuringDownload_EndsWhenDownloadFinishes()
         PreparedStore(firstRun:=True)
         SetupGate.Reset()
         Using program = Launch()
             ClickWindow("MSN Toolbar", 280, 12 + 60, 84 + 20)
             ' The window manager asks Form1 to close, as its close button in a task bar does.
-            Dim window = Xdo("search --sync --onlyvisible --name ""iPhone Drift""").Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).First()
-            Process.Start("wmctrl", "-i -c " & window).WaitForExit()
+            Process.Start("wmctrl", "-i -c " & FirstWindow("iPhone Drift")).WaitForExit()
             Assert.False(program.WaitForExit(2000))
             Assert.Equal("", Xdo("search --onlyvisible --name ""iPhone Drift""").Trim())
             SetupGate.Set()
