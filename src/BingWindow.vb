@@ -16,12 +16,10 @@ Public Class BingWindow
 
     Private Sub Download_Completed(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         My.Settings.StillDownloading = False
+        Dim closing As Boolean = My.Settings.NeedsToClose
+        My.Settings.NeedsToClose = False
         My.Settings.Save()
-        If My.Settings.NeedsToClose = True Then
-            My.Settings.NeedsToClose = False
-            My.Settings.Save()
-            Form1.Close()
-        End If
+        If closing Then Form1.Close()
     End Sub
 
     Private Sub CancelOffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelOffer.Click

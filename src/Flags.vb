@@ -1,5 +1,5 @@
 ''' <summary>
-''' Flags shared by Form1, Form2, Settings and BingWindow. -1 means set and 0 means clear.
+''' Flags shared by Form1, Form2 and Settings. -1 means set and 0 means clear.
 ''' </summary>
 Module Flags
     Public AddressVisible As Integer = 0
