@@ -23,11 +23,15 @@ Namespace Mono.WebKit
         Public Event LoadFinished As LoadFinishedEventHandler
 
         ''' <summary>
-        ''' The handle is the control's own window: a click on it is a click on the page.
+        ''' The handle is the control's own window: a click on it is a click on the page. While the
+        ''' process ends, Mono can no longer call through the Dispatcher, so the control's finalizer,
+        ''' which would call Shutdown through it, is not run then.
         ''' </summary>
         Public Function Load(ByVal handle As IntPtr, ByVal width As Integer, ByVal height As Integer) As Boolean
             host = Windows.Forms.Control.FromHandle(handle)
-            If host IsNot Nothing Then AddHandler host.MouseClick, AddressOf Host_MouseClick
+            If host Is Nothing Then Return True
+            AddHandler host.MouseClick, AddressOf Host_MouseClick
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() GC.SuppressFinalize(host)
             Return True
         End Function
 

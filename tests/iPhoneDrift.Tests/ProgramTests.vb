@@ -66,6 +66,7 @@ Public Class ProgramTests
         Using program = Launch()
             ClickWindow("iPhone Drift", 427, 395 + 3 + 11, 16 + 1 + 11)
             Assert.True(program.WaitForExit(10000))
+            Assert.Equal(0, program.ExitCode)
         End Using
     End Sub
 
@@ -75,6 +76,7 @@ Public Class ProgramTests
         Using program = Launch()
             Process.Start("wmctrl", "-i -c " & FirstWindow("iPhone Drift")).WaitForExit()
             Assert.True(program.WaitForExit(10000))
+            Assert.Equal(0, program.ExitCode)
         End Using
     End Sub
 
@@ -90,6 +92,7 @@ Public Class ProgramTests
             Assert.Equal("", Xdo("search --onlyvisible --name ""iPhone Drift""").Trim())
             SetupGate.Set()
             Assert.True(program.WaitForExit(10000))
+            Assert.Equal(0, program.ExitCode)
         End Using
     End Sub
 End Class
