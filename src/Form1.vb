@@ -61,14 +61,14 @@ Public Class Form1
                     ' dialog opens after Load has returned.
                     Timer3.Start()
                 Else
-
+                    key.Close()
                 End If
             Else
                 key2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\Microsoft\MSN\Toolbar")
                 If IsNothing(key2) Then
                     Timer3.Start()
                 Else
-
+                    key2.Close()
                 End If
 
             End If
@@ -213,9 +213,9 @@ Public Class Form1
 
         If e.KeyChar = (ChrW(Windows.Forms.Keys.Enter)) Then
             userisclickinglink = True
-            ' The query is inserted exactly as typed, between the SearchProvider and
+            ' The query is inserted, escaped for an address, between the SearchProvider and
             ' SearchProviderEndURL settings.
-            WebBrowser1.Navigate(My.Settings.SearchProvider & TextBox2.Text & My.Settings.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
+            WebBrowser1.Navigate(My.Settings.SearchProvider & Uri.EscapeDataString(TextBox2.Text) & My.Settings.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
             KeyboardURLPanel.Visible = False
             KeyboardGOOGLEPanel.Visible = False
             KeyboardNORMALPanel.Visible = False
@@ -590,10 +590,10 @@ Public Class Form1
 
     ''' <summary>
     ''' Runs on every repaint of the bar, so the search box shows the provider name again whenever
-    ''' the panel is redrawn.
+    ''' the panel is redrawn, unless the user is typing in it.
     ''' </summary>
     Private Sub AddressBarPanel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles AddressBarPanel.Paint
-        TextBox2.Text = My.Settings.SearchProviderName
+        If TextBox2.Focused = False Then TextBox2.Text = My.Settings.SearchProviderName
         My.Settings.Save()
     End Sub
 

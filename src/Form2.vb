@@ -207,16 +207,16 @@ Public Class Form2
         End If
     End Sub
     Private Sub AddressBarPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles AddressBarPanel.Paint
-        ' Each repaint shows the provider name in the search box. A click clears it, see
-        ' TextBox2_MouseClick.
-        TextBox2.Text = My.MySettings.Default.SearchProviderName
+        ' Each repaint shows the provider name in the search box, unless the user is typing in
+        ' it. A click clears it, see TextBox2_MouseClick.
+        If TextBox2.Focused = False Then TextBox2.Text = My.MySettings.Default.SearchProviderName
     End Sub
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
         If e.KeyChar = Chr(13) Then
             userisclickinglink = False
-            ' The search address is SearchProvider, then the typed text, then
-            ' SearchProviderEndURL.
-            Me.WebBrowser1.Navigate(My.MySettings.Default.SearchProvider & TextBox2.Text & My.MySettings.Default.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+            ' The search address is SearchProvider, then the typed text escaped for an address,
+            ' then SearchProviderEndURL.
+            Me.WebBrowser1.Navigate(My.MySettings.Default.SearchProvider & Uri.EscapeDataString(TextBox2.Text) & My.MySettings.Default.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
         End If
     End Sub
     

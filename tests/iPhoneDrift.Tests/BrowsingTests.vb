@@ -60,8 +60,8 @@ Public Class BrowsingTests
         Assert.True(Pump(Function() form.Label1.Text = "Results ?q=oat&end=1"))
 
         Landscape.Show()
-        Press(Landscape.TextBox2, "rye")
-        Assert.True(Pump(Function() Landscape.Label1.Text = "Results ?q=rye&end=1"))
+        Press(Landscape.TextBox2, "rye&oat")
+        Assert.True(Pump(Function() Landscape.Label1.Text = "Results ?q=rye%26oat&end=1"))
     End Sub
 
     <Fact>
