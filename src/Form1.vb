@@ -645,14 +645,16 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Rewrites a navigation only while the flag is set: the request is sent again with the
-    ''' configured User-Agent header, and the flag is cleared so later Navigating events pass
-    ''' through until Navigated or DocumentCompleted sets it again.
+    ''' Rewrites a navigation only while the flag is set: the request is cancelled and sent again,
+    ''' to the same frame, with the configured User-Agent header. The flag is cleared first so the
+    ''' resent request and later Navigating events pass through until Navigated or
+    ''' DocumentCompleted sets it again.
     ''' </summary>
     Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
         If userisclickinglink = True Then
-            WebBrowser1.Navigate(e.Url, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
             userisclickinglink = False
+            e.Cancel = True
+            WebBrowser1.Navigate(e.Url, e.TargetFrameName, Nothing, "User-Agent:" & My.Settings.UserAgent)
         End If
 
     End Sub
@@ -668,8 +670,8 @@ Public Class Form1
     End Sub
 
     Private Sub RefreshButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
-        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         userisclickinglink = False
+        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
     End Sub
 
     Private Sub Bookmark1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bookmark1.Click

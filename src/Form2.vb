@@ -282,10 +282,11 @@ Public Class Form2
 
     Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
         If userisclickinglink = True Then
-            ' Sends the page's own navigation again, this time with the header. The flag is
-            ' cleared so the resent navigation is not repeated.
-            WebBrowser1.Navigate(e.Url, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+            ' Cancels the page's own navigation and sends it again to the same frame, this time
+            ' with the header. The flag is cleared first so the resent navigation is not repeated.
             userisclickinglink = False
+            e.Cancel = True
+            WebBrowser1.Navigate(e.Url, e.TargetFrameName, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
         End If
     End Sub
 
@@ -300,8 +301,8 @@ Public Class Form2
     End Sub
 
     Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
-        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
         userisclickinglink = False
+        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
     End Sub
 
 #End Region
