@@ -4,7 +4,6 @@
 ''' options.
 ''' </summary>
 Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Win32 calls that Timer1 uses to find the page alert dialog and bring it to the front.
@@ -132,7 +131,7 @@ Public Class Form2
         ' The current page goes through My.Settings.CurrentURL, so Form1 reopens it with the same
         ' user agent.
         My.Settings.CurrentURL = WebBrowser1.Url.ToString()
-        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         Form1.StartPosition = FormStartPosition.Manual
         ' Point takes Integers, so X + 145.5 is rounded to even. X = 100 gives 246 and X = 101
         ' gives 246, so the real offset is 146 or 145.
@@ -152,7 +151,7 @@ Public Class Form2
             OppositeOrientation = 0
         End If
         My.Settings.CurrentURL = WebBrowser1.Url.ToString()
-        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         Form1.StartPosition = FormStartPosition.Manual
         Form1.Location = New Point(Location.X + 145.5, Location.Y - 145.5)
         Form1.Show()
@@ -203,20 +202,20 @@ Public Class Form2
             ' This Navigate already carries the User-Agent header, so Navigating must not send it
             ' again.
             userisclickinglink = False
-            Me.WebBrowser1.Navigate(TextBox1.Text, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+            Me.WebBrowser1.Navigate(TextBox1.Text, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         End If
     End Sub
     Private Sub AddressBarPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles AddressBarPanel.Paint
         ' Each repaint shows the provider name in the search box, unless the user is typing in
         ' it. A click clears it, see TextBox2_MouseClick.
-        If TextBox2.Focused = False Then TextBox2.Text = My.MySettings.Default.SearchProviderName
+        If TextBox2.Focused = False Then TextBox2.Text = My.Settings.SearchProviderName
     End Sub
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             userisclickinglink = False
             ' The search address is SearchProvider, then the typed text escaped for an address,
             ' then SearchProviderEndURL.
-            Me.WebBrowser1.Navigate(My.MySettings.Default.SearchProvider & Uri.EscapeDataString(TextBox2.Text) & My.MySettings.Default.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+            Me.WebBrowser1.Navigate(My.Settings.SearchProvider & Uri.EscapeDataString(TextBox2.Text) & My.Settings.SearchProviderEndURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         End If
     End Sub
     
@@ -252,7 +251,7 @@ Public Class Form2
         Form1.BackgroundImage = My.Resources.BackImage
         OppositeOrientation = 0
         My.Settings.CurrentURL = WebBrowser1.Url.ToString()
-        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+        Form1.WebBrowser1.Navigate(My.Settings.CurrentURL, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
         Form1.StartPosition = FormStartPosition.Manual
         Form1.Location = New Point(Location.X + 145.5, Location.Y - 145.5)
         Form1.Show()
@@ -262,10 +261,10 @@ Public Class Form2
         Form1.Close2.Hide()
         Form1.Close3.Hide()
         Form1.Close4.Hide()
-        Form1.Bookmark1.Text = My.MySettings.Default.Bookmark1
-        Form1.Bookmark2.Text = My.MySettings.Default.Bookmark2
-        Form1.Bookmark3.Text = My.MySettings.Default.Bookmark3
-        Form1.Bookmark4.Text = My.MySettings.Default.Bookmark4
+        Form1.Bookmark1.Text = My.Settings.Bookmark1
+        Form1.Bookmark2.Text = My.Settings.Bookmark2
+        Form1.Bookmark3.Text = My.Settings.Bookmark3
+        Form1.Bookmark4.Text = My.Settings.Bookmark4
         Me.Hide()
     End Sub
 
@@ -286,7 +285,7 @@ Public Class Form2
             ' with the header. The flag is cleared first so the resent navigation is not repeated.
             userisclickinglink = False
             e.Cancel = True
-            WebBrowser1.Navigate(e.Url, e.TargetFrameName, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+            WebBrowser1.Navigate(e.Url, e.TargetFrameName, Nothing, "User-Agent:" & My.Settings.UserAgent)
         End If
     End Sub
 
@@ -302,7 +301,7 @@ Public Class Form2
 
     Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
         userisclickinglink = False
-        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.MySettings.Default.UserAgent)
+        WebBrowser1.Navigate(WebBrowser1.Url, Nothing, Nothing, "User-Agent:" & My.Settings.UserAgent)
     End Sub
 
 #End Region
